@@ -2,48 +2,6 @@ Namespace Hlutafelagasyn
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(30)> _
-    Private mStada As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(30)> _
-    Private mLysing As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(11)> _
-    Private mKenni As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(31)> _
-    Private mNafn As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(21)> _
-    Private mHeimili As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(3)> _
-    Private mPonr As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(25)> _
-    Private mPost As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(11)> _
-    Private tKenni As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(31)> _
-    Private tHlutafelag As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(30)> _
-    Private tStada As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(30)> _
-    Private tLysing As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(21)> _
-    Private tHeimili As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(3)> _
-    Private tPonr As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(25)> _
-    Private tPost As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(5)> _
-    Private tBrottfellt As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(10)> _
-    Public WKennitala As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(1)> _
-    Public WVilla As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(1)> _
-    Public WIniSkraTil As String
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(2)> _
-    Private pwlenc As String
-    <ASNA.VisualRPG.Runtime.FixedDecimalType2Attribute(2, 0, CType(2, ASNA.VisualRPG.Runtime.FixedDecimalType2Attribute.DecimalKind))> _
-    Public Klukka As Decimal
-    <ASNA.VisualRPG.Runtime.CharTypeAttribute(8)> _
-    Private Wklukka As String
     Private f As String
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -1,7 +1,7 @@
 Imports ASNA.DataGate.Client
 Imports ASNA.DataGate.Common
 
-Namespace a
+Namespace MemoryFileData
 <Serializable(), Global.System.ComponentModel.ToolboxItem(False)>
 Public Class Form1_MemFile
     Inherits AdgDataSet
@@ -78,7 +78,7 @@ Public Class Form1_MemFile
     ''' <summary>
     ''' Stays Nothing until InitializeFormats runs.
     ''' </summary>
-    Public MemFileData As MemFileFmt
+    Public MemFileFmtRecord As MemFileFmt
 
     Public Sub New()
         MyBase.New("Form1_MemFile")
@@ -96,7 +96,7 @@ Public Class Form1_MemFile
     Public Overrides Sub InitializeFormats()
         ' The name looked up must equal the element name in xmlStr. Otherwise Tables returns
         ' Nothing and every property access fails.
-        MemFileData = New MemFileFmt(Tables("MemFileFmt"), Me)
+        MemFileFmtRecord = New MemFileFmt(Tables("MemFileFmt"), Me)
     End Sub
 
     ''' <summary>

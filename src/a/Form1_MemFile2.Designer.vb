@@ -1,4 +1,4 @@
-Namespace a
+Namespace MemoryFileData
 <Serializable(), Global.System.ComponentModel.ToolboxItem(False)>
 Public Class Form1_MemFile2
     Inherits ASNA.DataGate.Client.AdgDataSet
@@ -74,7 +74,7 @@ Public Class Form1_MemFile2
 "  </xs:element>" & vbCrLf &
 "</xs:schema>"
 
-    Public MemFile2Data As MemFile2Fmt
+    Public MemFile2FmtRecord As MemFile2Fmt
 
     Public Sub New()
         MyBase.New("Form1_MemFile2")
@@ -86,7 +86,7 @@ Public Class Form1_MemFile2
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        MemFile2Data = New MemFile2Fmt(Tables("MemFile2Fmt"), Me)
+        MemFile2FmtRecord = New MemFile2Fmt(Tables("MemFile2Fmt"), Me)
     End Sub
 
     Public Overrides Sub Initialize()
