@@ -11,7 +11,7 @@ Namespace Hlutafelagasyn
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnHlutaf_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnHlutaf_Click(sender As System.Object, e As System.EventArgs) Handles BtnHlutaf.Click
         If radioHF.Checked Then
             WKennitala = AdjustRightLength(txtKennitala.Text, 10)
             WParmUSer = TxtUser.Text
@@ -170,18 +170,18 @@ Partial Public Class Form1
         End If
         Cursor = Cursors.Default
     End Sub
-    Private Sub btnBuid_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnBuid_Click(sender As System.Object, e As System.EventArgs) Handles btnBuid.Click
         Call BuaTilTextaskra()
         Application.Exit()
     End Sub
-    Private Sub radioTS_Click(sender As Object, e As EventArgs)
+    Private Sub radioTS_Click(sender As Object, e As EventArgs) Handles radioTS.Click
         If radioTS.Checked = True Then
             labelKennitala.Text = "Kennitala aðila"
             tabControl1.SelectedIndex = 1
             BtnHlutaf.Focus()
         End If
     End Sub
-    Private Sub radioHF_Click(sender As Object, e As EventArgs)
+    Private Sub radioHF_Click(sender As Object, e As EventArgs) Handles radioHF.Click
         If radioHF.Checked = True Then
             labelKennitala.Text = "Kennitala fyrirtækis"
             tabControl1.SelectedIndex = 0

@@ -9,7 +9,7 @@ Namespace Hlutafelagasyn
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub saveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub saveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles saveFileDialog1.FileOk
         FileOkClicked = True
     End Sub
 

@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' and the person view fills A–F. If neither radio button is checked, only the date and time in
     ''' row 1 are written.
     ''' </summary>
-    Private Sub btnExcel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel1.Click
         Dim strngHaus, strngLina, teljari As String
         Dim RowsToSkip As Decimal
         Dim i As Integer
