@@ -60,7 +60,7 @@ Partial Public Class Form1
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.CenterToScreen()
 
-        WMappa = Environment.CurrentDirectory.ToUpper()
+        WMappa = Environment.CurrentDirectory
 
         WTxtSkra = WMappa.Trim() & "\Hlutafelagasyn.ini"
 
