@@ -32,6 +32,15 @@ Namespace Hlutafelagasyn
             End Get
         End Property
 
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://xml.valnero.example/tjodarsyn_hlutafelog/service.asmx")>  _
+        Public ReadOnly Property TjodarsynXML_Hlutafelog() As String
+            Get
+                Return CType(Me("TjodarsynXML_Hlutafelog"),String)
+            End Get
+        End Property
+
         Private Shared Sub InitializeDefaultInstance()
             defaultInstance = TryCast(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New Settings()), Settings)
         End Sub

@@ -45,7 +45,7 @@ Namespace [is].valnero.xml
             ' This assignment goes through the shadowed Url setter, but MyBase.Url is still unset,
             ' so the credential reset there cannot fire. Because this address is not local, the
             ' Else branch runs and later Url changes leave UseDefaultCredentials alone.
-            Me.Url = "https://xml.valnero.example/tjodarsyn_hlutafelog/service.asmx"
+            Me.Url = Global.Hlutafelagasyn.Settings.Default.TjodarsynXML_Hlutafelog
             ' The credential default is decided once, from the starting address.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
