@@ -68,7 +68,7 @@ Module Registry
 
     ''' <summary>
     ''' A person: name and address from their first party row, and a row for each company
-    ''' where they are a party.
+    ''' where they are a party, with the first of their roles there.
     ''' </summary>
     Private Function Stjornir(kennitala As String, adgangur As String) As XML_Stjornir
         Dim adild As List(Of DataRow) = Radir("Adili", "KENNADILA", kennitala)
@@ -84,7 +84,10 @@ Module Registry
         svar.HeimiliAdila = Gildi(adild(0), "HeimADILA")
         svar.PonrAdila = Gildi(adild(0), "PnrADILA")
         svar.PostfangAdila = Gildi(adild(0), "PostADILA")
+        Dim felog As New List(Of String)
         For Each rod As DataRow In adild
+            If felog.Contains(Gildi(rod, "KENNITALA")) Then Continue For
+            felog.Add(Gildi(rod, "KENNITALA"))
             Dim felag As DataRow = Radir("Felag", "KENNITALA", Gildi(rod, "KENNITALA"))(0)
             Dim brottfellt As String = Gildi(felag, "DAG_BROTTF")
             tafla.Rows.Add(Gildi(felag, "KENNITALA"), Gildi(felag, "STYTTHEITI"), Gildi(rod, "STODULYS"), Gildi(rod, "TEGLYSING"),
