@@ -1,6 +1,7 @@
 ' Stand-in for Excel, a host program that cannot run here: it keeps the workbook in memory and
 ' writes each value set in a cell to standard output as "SheetName!B5: value", so that an
-' export can be read. Formatting is kept on the objects and not drawn.
+' export can be read. Formatting is kept on the objects and not drawn; a range is known by
+' its first cell, which is all that the program's cell writes use.
 Namespace Microsoft.Office.Interop.Excel
 
     Public Enum XlHAlign
@@ -55,7 +56,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property Cells As Range
             Get
-                Return New Range(Me, 1, 1, 1048576, 16384)
+                Return New Range(Me, 1, 1)
             End Get
         End Property
 
@@ -67,35 +68,31 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property Range(cell1 As String, cell2 As String) As Range
             Get
-                Dim first As Range = Cells.At(cell1), last As Range = Cells.At(cell2)
-                Return New Range(Me, first.Row, first.Column, last.Row, last.Column)
+                Return Cells.At(cell1)
             End Get
         End Property
     End Class
 
     Public Class Range
         Private ReadOnly sheet As Worksheet
-        Friend ReadOnly Row, Column, LastRow, LastColumn As Integer
+        Friend ReadOnly Row, Column As Integer
         Public ReadOnly Font As New Font
         Public ReadOnly Interior As New Interior
         Public ReadOnly Borders As New Borders
         Public HorizontalAlignment As Object
         Public WrapText As Boolean
         Public RowHeight, ColumnWidth, NumberFormat As Object
-        Public MergeCells As Boolean
 
-        Friend Sub New(sheet As Worksheet, row As Integer, column As Integer, lastRow As Integer, lastColumn As Integer)
+        Friend Sub New(sheet As Worksheet, row As Integer, column As Integer)
             Me.sheet = sheet
             Me.Row = row
             Me.Column = column
-            Me.LastRow = lastRow
-            Me.LastColumn = lastColumn
         End Sub
 
         ''' <summary>The cell at row and column counted from this range's first cell; setting it sets its value.</summary>
         Default Public Property Item(row As Integer, column As Integer) As Object
             Get
-                Return New Range(sheet, Me.Row + row - 1, Me.Column + column - 1, Me.Row + row - 1, Me.Column + column - 1)
+                Return New Range(sheet, Me.Row + row - 1, Me.Column + column - 1)
             End Get
             Set(value As Object)
                 Dim cell As Range = CType(Item(row, column), Range)
@@ -111,7 +108,6 @@ Namespace Microsoft.Office.Interop.Excel
         End Function
 
         Public Sub Merge()
-            MergeCells = True
         End Sub
 
         Public Sub AutoFit()
