@@ -122,7 +122,7 @@ Module Tests
         Dim form As Form1 = Open()
         Find(form, "txtKennitala").Text = "4108931230"
         Click(form, "btnHreinsa")
-        Equal(" ", Find(form, "txtKennitala").Text)
+        Equal("", Find(form, "txtKennitala").Text)
         Equal("txtKennitala", form.ActiveControl.Name)
     End Sub
 

@@ -9,7 +9,7 @@ Partial Public Class Form1
 #Region " Hreinsa innslátt "
 
     Private Sub btnHreinsa_Click(sender As Object, e As EventArgs) Handles btnHreinsa.Click
-        txtKennitala.Text = " "
+        txtKennitala.Text = ""
         ' Focus returns to the entry field so the next number can be typed without clicking.
         txtKennitala.Focus()
     End Sub
