@@ -80,7 +80,9 @@ Partial Public Class Form1
         If WIniSkraTil = "J" Then
 
             ' The file must hold at least eleven lines: ReadLine returns Nothing at end of file,
-            ' and .Length then throws. This first line is read only to skip it.
+            ' and .Length then throws, after Finally has closed the file. This first line is read
+            ' only to skip it.
+            Try
             WTxtLina = ReadAFile.ReadLine()
             Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    'Blanklína
             WTxtLina = ReadAFile.ReadLine()
@@ -164,8 +166,10 @@ Partial Public Class Form1
             End If
 
 
+            Finally
             ReadAFile.Close()
             ReadAFile = Nothing
+            End Try
 
             ' Focus goes to the user box only when no characters were built.
             If TxtUser.Text Is Nothing OrElse HelperFunctions.CompareStrings(TxtUser.Text, " ") = 0 Then
