@@ -16,11 +16,12 @@ Partial Public Class Form1
         Dim i As Integer
         Dim cpy_culture As System.Globalization.CultureInfo
         Dim cul As System.Globalization.CultureInfo
-        ' The caller's culture is saved here and put back before AutoFit. Every cell write in
-        ' between runs under en-US.
+        ' The caller's culture is saved here and put back before AutoFit, or by Finally when the
+        ' export fails. Every cell write in between runs under en-US.
         cpy_culture = System.Threading.Thread.CurrentThread.CurrentCulture
         cul = System.Globalization.CultureInfo.CreateSpecificCulture("en-US")
         System.Threading.Thread.CurrentThread.CurrentCulture = cul
+        Try
 
 
         LblMsg.Text = "Er að skrifa út í Excel..."
@@ -121,6 +122,12 @@ Partial Public Class Form1
 
             'í raðir setja inn hlutfélagsupplýsingarnar sem eru bara eitt stitk hver lína
 
+            ' Column B is text before anything is written to it, so a kennitala keeps its leading zero.
+            xlRange = xlSheet.Range("B3", "B21")
+            With xlRange
+                .ColumnWidth = 30
+                .NumberFormat = "@"
+            End With
             xlApp.Cells(5, 1) = "Kennitala"
             xlApp.Cells(5, 2) = textKennitala.Text
             ' The removed-company warning goes in C5 only while groupBrottfellt is shown.
@@ -210,15 +217,8 @@ Partial Public Class Form1
             xlApp.Cells(21, 1) = "Dagsetning samþykkta: "
             xlApp.Cells(21, 2) = WDagtest.Trim
 
-            xlRange = xlSheet.Range("B3", "B21")
-            With xlRange
-                .ColumnWidth = 30
-                .NumberFormat = "@"
-            End With
-
-
             WDagtest = WSvarHF.DAGS_SAMTH.Day.ToString & "." & WSvarHF.DAGS_SAMTH.Month.ToString & "." & WSvarHF.DAGS_SAMTH.Year.ToString
-            If HelperFunctions.CompareStrings(WDagtest, " ") <> 0 Then
+            If WSvarHF.DAGS_SAMTH <> Date.MinValue Then
                 xlApp.Cells(23, 2) = "Stjórn félagsins skipa skv. samþykktum " & WDagtest
             Else
                 xlApp.Cells(23, 2) = "Stjórn félagsins skipa"
@@ -581,6 +581,10 @@ Partial Public Class Form1
                             MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         ' Focus moves to the exit button after the user closes the confirmation.
         BtnExit.Focus()
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = cpy_culture
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
