@@ -8,13 +8,6 @@ Partial Public Class Form1
 
     Inherits System.Windows.Forms.Form
 
-    Protected b As Char() = New String("0"c, 100).ToCharArray()
-    Protected c As Char = "0"c
-    Protected d As Char = "0"c
-
-
-
-
 #Region "Reading the ini file"
 
 #End Region

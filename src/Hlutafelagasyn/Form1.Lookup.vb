@@ -65,7 +65,7 @@ Partial Public Class Form1
                         mHeimili = AdjustRightLength(DataLina("HeimADILA").ToString.Trim(), 21)
                         mPonr = AdjustRightLength(DataLina("PnrADILA").ToString.Trim(), 3)
                         mPost = AdjustRightLength(DataLina("PostADILA").ToString.Trim(), 25)
-                        MemFile.Write("MemFileFmt", b)
+                        MemFile.Write("MemFileFmt", Indicators)
                     End If
                 Next
                 For Each Visbending As DataRow In WSvarHF.Adilar.Tables(0).Rows
@@ -78,7 +78,7 @@ Partial Public Class Form1
                         mHeimili = AdjustRightLength(DataLina("HeimADILA").ToString.Trim(), 21)
                         mPonr = AdjustRightLength(DataLina("PnrADILA").ToString.Trim(), 3)
                         mPost = AdjustRightLength(DataLina("PostADILA").ToString.Trim(), 25)
-                        MemFile.Write("MemFileFmt", b)
+                        MemFile.Write("MemFileFmt", Indicators)
                     End If
                 Next
                 For Each Visbending As DataRow In WSvarHF.Adilar.Tables(0).Rows
@@ -91,7 +91,7 @@ Partial Public Class Form1
                         mHeimili = AdjustRightLength(DataLina("HeimADILA").ToString.Trim(), 21)
                         mPonr = AdjustRightLength(DataLina("PnrADILA").ToString.Trim(), 3)
                         mPost = AdjustRightLength(DataLina("PostADILA").ToString.Trim(), 25)
-                        MemFile.Write("MemFileFmt", b)
+                        MemFile.Write("MemFileFmt", Indicators)
                     End If
                 Next
                 For Each Visbending As DataRow In WSvarHF.Adilar.Tables(0).Rows
@@ -104,7 +104,7 @@ Partial Public Class Form1
                         mHeimili = AdjustRightLength(DataLina("HeimADILA").ToString.Trim(), 21)
                         mPonr = AdjustRightLength(DataLina("PnrADILA").ToString.Trim(), 3)
                         mPost = AdjustRightLength(DataLina("PostADILA").ToString.Trim(), 25)
-                        MemFile.Write("MemFileFmt", b)
+                        MemFile.Write("MemFileFmt", Indicators)
                     End If
                 Next
                 GridHlutafelag.DataSource = CType(MemFile.DataSet, DataSet).Tables(0)
@@ -155,7 +155,7 @@ Partial Public Class Form1
                     Else
                         tBrottDags = DateTime.MinValue
                     End If
-                    MemFile2.Write("MemFile2Fmt", b)
+                    MemFile2.Write("MemFile2Fmt", Indicators)
                 Next
                 GridIStjornum.DataSource = CType(MemFile2.DataSet, DataSet).Tables(0)
                 If CType(MemFile2.DataSet, DataSet).Tables(0).Rows.Count = 0 Then

@@ -2,8 +2,6 @@ Namespace Hlutafelagasyn
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private f As String
-
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If (disposing) AndAlso (Not (components) Is Nothing) Then
             components.Dispose()
@@ -136,7 +134,7 @@ Partial Public Class Form1
         ' that precision.
         Klukka = 30
         Wklukka = "        "
-        f = System.Environment.NewLine
+        NewLine = System.Environment.NewLine
     End Sub
 
     ''' <summary>

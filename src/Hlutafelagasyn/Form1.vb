@@ -8,15 +8,15 @@ Partial Public Class Form1
     ''' </summary>
     <ASNA.VisualRPG.Runtime.IndicatorType>
     <ASNA.VisualRPG.Runtime.DimArrayType(New Integer() {100})>
-    Protected Indicators As Char()
+    Protected Indicators As Char() = New String("0"c, 100).ToCharArray()
     ''' <summary>
     ''' LR and RT follow RPG's last-record and return indicators. They are kept apart from the
     ''' numbered array.
     ''' </summary>
     <ASNA.VisualRPG.Runtime.IndicatorType>
-    Protected IndicatorLR As Char
+    Protected IndicatorLR As Char = "0"c
     <ASNA.VisualRPG.Runtime.IndicatorType>
-    Protected IndicatorRT As Char
+    Protected IndicatorRT As Char = "0"c
     ''' <summary>
     ''' CharType fields are fixed-length. The runtime pads a shorter value with blanks and cuts a
     ''' longer one at the declared width, so this field never holds more than 30 characters.
