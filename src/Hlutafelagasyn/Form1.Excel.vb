@@ -62,7 +62,7 @@ Partial Public Class Form1
         Wklukka = FixedString.AdjustRightLength(wklukkudagur.Hour.ToString & ":" & wklukkudagur.Minute.ToString & ":" & wklukkudagur.Second.ToString, 8)
 
         xlApp.Cells(1, 1) = dagsDMY.ToString
-        xlApp.Cells(1, 3) = Wklukka.ToString
+        xlApp.Cells(1, 3) = Wklukka
         xlRange = xlSheet.Range("A1", "C1")
         With xlRange
             .Font.Name = "Arial"
@@ -77,9 +77,7 @@ Partial Public Class Form1
         progressBar1.Step = 1
         progressBar1.Value = 1
 
-        ' Checked becomes 1 and then "1", so this branch runs only when radioHF is checked. The
-        ' ElseIf below does the same for radioTS.
-        If HelperFunctions.CompareStrings(Convert.ToString(Convert.ToInt32(radioHF.Checked)), Convert.ToString("1"c)) = 0 Then
+        If radioHF.Checked Then
             'setja hér inn töfluna sem geymd hefur verið og setja í viðeigandi Grid
             xlSheet.Cells(2, 1) = "Upplýsingar úr Hlutafélagaskrá"
             xlRange = xlSheet.Range("A2", "C2")
@@ -131,7 +129,7 @@ Partial Public Class Form1
             xlApp.Cells(5, 1) = "Kennitala"
             xlApp.Cells(5, 2) = textKennitala.Text
             ' The removed-company warning goes in C5 only while groupBrottfellt is shown.
-            If HelperFunctions.CompareStrings(Convert.ToString(Convert.ToInt32(groupBrottfellt.Visible)), Convert.ToString("1"c)) = 0 Then
+            If groupBrottfellt.Visible Then
                 xlApp.Cells(5, 3) = "ATH:Brottfellt fyrirtæki !"
             End If
             xlApp.Cells(6, 1) = "Hlutafélag (stytt heiti)"
@@ -425,7 +423,7 @@ Partial Public Class Form1
             ' The print area covers only the three columns the company view fills.
             xlSheet.PageSetup.PrintArea = "$A:$C"
 
-        ElseIf HelperFunctions.CompareStrings(Convert.ToString(Convert.ToInt32(radioTS.Checked)), Convert.ToString("1"c)) = 0 Then
+        ElseIf radioTS.Checked Then
 
             xlSheet.Cells(2, 1) = "Upplýsingar úr Hlutafélagaskrá um stjórnarsetu aðila"
             xlRange = xlSheet.Range("A2", "F2")

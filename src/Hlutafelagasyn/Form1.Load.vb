@@ -77,9 +77,9 @@ Partial Public Class Form1
             ' only to skip it.
             Try
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    'Blanklína
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    'Blanklína
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '1 Línan með Borgarstaður og allt tómt
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '1 Línan með Borgarstaður og allt tómt
             ' Only lines longer than 100 characters are used, so every 1-based position taken
             ' below (at most 90) exists.
             If Wlengd > 100D Then
@@ -94,7 +94,7 @@ Partial Public Class Form1
 
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '2 Línan með Eigandi og allt tómt
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '2 Línan með Eigandi og allt tómt
             If Wlengd > 100D Then
                 ' This character is taken whenever the line is long enough. Each later line adds
                 ' one more only while pwlen reaches that line's number, so pwlen 3 builds three
@@ -103,55 +103,55 @@ Partial Public Class Form1
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '3 Línan með Titill og allt tómt
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '3 Línan með Titill og allt tómt
             If Wlengd > 100D AndAlso pwlen >= 2D Then
                 TxtUser.Text = TxtUser.Text.Trim() & HelperFunctions.DoBuiltInSubSt(WTxtLina, 66, 1)
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '4 Línan með Akstur og allt tómt
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '4 Línan með Akstur og allt tómt
             If Wlengd > 100D AndAlso pwlen >= 3D Then
                 TxtUser.Text = TxtUser.Text.Trim() & HelperFunctions.DoBuiltInSubSt(WTxtLina, 90, 1)
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '5 Línan með Auðkenni og allt tómt
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '5 Línan með Auðkenni og allt tómt
             If Wlengd > 100D AndAlso pwlen >= 4D Then
                 TxtUser.Text = TxtUser.Text.Trim() & HelperFunctions.DoBuiltInSubSt(WTxtLina, 7, 1)
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '6 Línan með GreiðandiUmboðsm og allt tómt(On-Off)
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '6 Línan með GreiðandiUmboðsm og allt tómt(On-Off)
             If Wlengd > 100D AndAlso pwlen >= 5D Then
                 TxtUser.Text = TxtUser.Text.Trim() & HelperFunctions.DoBuiltInSubSt(WTxtLina, 42, 1)
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '7 Línan
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '7 Línan
             If Wlengd > 100D AndAlso pwlen >= 6D Then
                 TxtUser.Text = TxtUser.Text.Trim() & HelperFunctions.DoBuiltInSubSt(WTxtLina, 82, 1)
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '8 Línan
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '8 Línan
             If Wlengd > 100D AndAlso pwlen >= 7D Then
                 TxtUser.Text = TxtUser.Text.Trim() & HelperFunctions.DoBuiltInSubSt(WTxtLina, 31, 1)
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '9 Línan
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '9 Línan
             If Wlengd > 100D AndAlso pwlen >= 8D Then
                 TxtUser.Text = TxtUser.Text.Trim() & HelperFunctions.DoBuiltInSubSt(WTxtLina, 54, 1)
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '10 Línan
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '10 Línan
             If Wlengd > 100D AndAlso pwlen >= 9D Then
                 TxtUser.Text = TxtUser.Text.Trim() & HelperFunctions.DoBuiltInSubSt(WTxtLina, 14, 1)
             End If
 
             WTxtLina = ReadAFile.ReadLine()
-            Wlengd = FixedDecimal.Truncate(AVRConvert.ToDecimal(WTxtLina.Length), 3, 0, False)    '11 Línan
+            Wlengd = FixedDecimal.Truncate(WTxtLina.Length, 3, 0, False)    '11 Línan
             ' Unlike the steps above, this one needs pwlen to be exactly 10, so a pwlen above 10
             ' builds nine characters.
             If Wlengd > 100D AndAlso pwlen = 10D Then

@@ -53,7 +53,7 @@ Partial Public Class Form1
                 label17.Text = "Stjórn m.v. dagssetningu síðustu breytinga " & WDagtest
                 WDagtest = WSvarHF.DAGS_SAMTH.Day.ToString & "." & WSvarHF.DAGS_SAMTH.Month.ToString & "." & WSvarHF.DAGS_SAMTH.Year.ToString
                 label17.Text = label17.Text & " en dagsetning samþykkta er frá " & WDagtest
-                CType(MemFile.DataSet, DataSet).Clear()
+                MemFile.DataSet.Clear()
                 For Each Visbending As DataRow In WSvarHF.Adilar.Tables(0).Rows
                     DataLina = Visbending
                     If CompareStrings(DataLina("TEGUND").ToString.Trim(), "1") = 0 Then
@@ -107,8 +107,8 @@ Partial Public Class Form1
                         MemFile.Write("MemFileFmt", Indicators)
                     End If
                 Next
-                GridHlutafelag.DataSource = CType(MemFile.DataSet, DataSet).Tables(0)
-                If CType(MemFile.DataSet, DataSet).Tables(0).Rows.Count = 0 Then
+                GridHlutafelag.DataSource = MemFile.DataSet.Tables(0)
+                If MemFile.DataSet.Tables(0).Rows.Count = 0 Then
                     LblMsg.Text = "Engar færslur fundust"
                 Else
                     LblMsg.Text = "Færslur fundust"
@@ -138,7 +138,7 @@ Partial Public Class Form1
                 textHeimiliAdila.Text = WSvarTS.HeimiliAdila.Trim()
                 textPostfangAdila.Text = WSvarTS.PonrAdila.Trim & " - " & WSvarTS.PostfangAdila.Trim()
                 textDags.Text = DateTime.Now.ToString
-                CType(MemFile2.DataSet, DataSet).Clear()
+                MemFile2.DataSet.Clear()
                 For Each Visbending As DataRow In WSvarTS.I_STJORNUM.Tables(0).Rows
                     DataLina = Visbending
                     tKenni = AdjustRightLength((DoBuiltInSubSt(DataLina("KENNITALA").ToString(), 1, 6) & "-" & DoBuiltInSubSt(DataLina("KENNITALA").ToString(), 7, 4)).Trim(), 11)
@@ -151,14 +151,14 @@ Partial Public Class Form1
                     tBrottfellt = AdjustRightLength(DataLina("Brottfellt").ToString.Trim(), 5)
                     WDagtest = DataLina("BrottDags").ToString.Trim()
                     If CompareStrings(WDagtest, " ") <> 0 Then
-                        tBrottDags = ASNA.VisualRPG.Runtime.DateTime.ConvertStampToDate(DateTime.Parse(WDagtest.ToString()))
+                        tBrottDags = ASNA.VisualRPG.Runtime.DateTime.ConvertStampToDate(DateTime.Parse(WDagtest))
                     Else
                         tBrottDags = DateTime.MinValue
                     End If
                     MemFile2.Write("MemFile2Fmt", Indicators)
                 Next
-                GridIStjornum.DataSource = CType(MemFile2.DataSet, DataSet).Tables(0)
-                If CType(MemFile2.DataSet, DataSet).Tables(0).Rows.Count = 0 Then
+                GridIStjornum.DataSource = MemFile2.DataSet.Tables(0)
+                If MemFile2.DataSet.Tables(0).Rows.Count = 0 Then
                     LblMsg.Text = "Engar færslur fundust"
                 Else
                     LblMsg.Text = "Færslur fundust"
@@ -198,7 +198,7 @@ Partial Public Class Form1
         End Try
         WTxtLina = "USER:"
         WriteAFile.WriteLine(WTxtLina)
-        pwlen = ASNA.VisualRPG.Runtime.FixedDecimal.Truncate(ASNA.VisualRPG.Runtime.AVRConvert.ToDecimal(TxtUser.Text.Trim.Length), 2, 0, False)
+        pwlen = ASNA.VisualRPG.Runtime.FixedDecimal.Truncate(TxtUser.Text.Trim.Length, 2, 0, False)
         pwlenc = MergeRight(DecimalToMemUnits(pwlen, 2, 0), pwlenc)
         WTxtLina = "3032GHA49G6e35F5497G9ssY642324DFH9Ge6g35F549KGTRs46193246ADFeGGgFgFGFd49KYE46373246GFeHGSREYg54gd9KT9E4"
         WTxtLina = DoBuiltInSubStAssign(WTxtLina, 21, 1, DoBuiltInSubSt(pwlenc, 1, 1), False)

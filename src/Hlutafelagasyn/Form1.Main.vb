@@ -17,9 +17,7 @@ Partial Public Class Form1
     Private Property Dagdmy As String
         <ASNA.VisualRPG.Runtime.CharTypeAttribute(2)> _
         Get
-            Dim Temp9 As String = "  "
-            Temp9 = dagsDMY.Dagdmy
-            Return (Temp9)
+            Return dagsDMY.Dagdmy
         End Get
         Set(ByVal value As String)
             value = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(value, 2)
@@ -31,9 +29,7 @@ Partial Public Class Form1
     Private Property Strik1dmy As String
         <ASNA.VisualRPG.Runtime.CharTypeAttribute(1)> _
         Get
-            Dim Temp10 As String = " "
-            Temp10 = dagsDMY.Strik1dmy
-            Return (Temp10)
+            Return dagsDMY.Strik1dmy
         End Get
         Set(ByVal value As String)
             value = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(value, 1)
@@ -45,9 +41,7 @@ Partial Public Class Form1
     Private Property Mandmy As String
         <ASNA.VisualRPG.Runtime.CharTypeAttribute(2)> _
         Get
-            Dim Temp11 As String = "  "
-            Temp11 = dagsDMY.Mandmy
-            Return (Temp11)
+            Return dagsDMY.Mandmy
         End Get
         Set(ByVal value As String)
             value = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(value, 2)
@@ -59,9 +53,7 @@ Partial Public Class Form1
     Private Property Strik2dmy As String
         <ASNA.VisualRPG.Runtime.CharTypeAttribute(1)> _
         Get
-            Dim Temp12 As String = " "
-            Temp12 = dagsDMY.Strik2dmy
-            Return (Temp12)
+            Return dagsDMY.Strik2dmy
         End Get
         Set(ByVal value As String)
             value = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(value, 1)
@@ -73,9 +65,7 @@ Partial Public Class Form1
     Private Property Ardmy As String
         <ASNA.VisualRPG.Runtime.CharTypeAttribute(4)> _
         Get
-            Dim Temp13 As String = "    "
-            Temp13 = dagsDMY.Ardmy
-            Return (Temp13)
+            Return dagsDMY.Ardmy
         End Get
         Set(ByVal value As String)
             value = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(value, 4)

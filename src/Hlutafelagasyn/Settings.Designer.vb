@@ -18,11 +18,11 @@ Namespace Hlutafelagasyn
 
         Public Sub New()
             MyBase.New
-            Me.IndicatorLR = CType(("0"c),Char)
-            Me.IndicatorRT = CType(("0"c),Char)
+            Me.IndicatorLR = "0"c
+            Me.IndicatorRT = "0"c
             Me.Indicators = New Char(99) {}
             For i = 0 To 100 - 1
-                Me.Indicators(i) = CType(("0"c),Char)
+                Me.Indicators(i) = "0"c
             Next i
         End Sub
 

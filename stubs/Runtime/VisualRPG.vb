@@ -108,12 +108,6 @@ Namespace ASNA.VisualRPG.Runtime
         End Function
     End Class
 
-    Public NotInheritable Class AVRConvert
-        Public Shared Function ToDecimal(value As Integer) As Decimal
-            Return value
-        End Function
-    End Class
-
     ''' <summary>
     ''' Memory units are the characters of a field as it stands in memory; a number is held as
     ''' one digit character a unit, zero-filled on the left.

@@ -23,11 +23,11 @@ Namespace [is].valnero.xml
 
         Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
             MyBase.New(exception, cancelled, userState)
-            Me.IndicatorLR = CType(("0"c),Char)
-            Me.IndicatorRT = CType(("0"c),Char)
+            Me.IndicatorLR = "0"c
+            Me.IndicatorRT = "0"c
             Me.Indicators = New Char(99) {}
             For i = 0 To 100 - 1
-                Me.Indicators(i) = CType(("0"c),Char)
+                Me.Indicators(i) = "0"c
             Next i
             Me.m_Initializeind_g0()
             Me.results = results
