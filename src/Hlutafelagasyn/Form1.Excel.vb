@@ -11,8 +11,8 @@ Partial Public Class Form1
     ''' row 1 are written.
     ''' </summary>
     Private Sub btnExcel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel1.Click
-        Dim strngHaus, strngLina, teljari As String
-        Dim RowsToSkip As Decimal
+        Dim strngHaus, FirstCell, LastCell As String
+        Dim CurrentRow As Decimal
         Dim i As Integer
         Dim cpy_culture As System.Globalization.CultureInfo
         Dim cul As System.Globalization.CultureInfo
@@ -242,31 +242,31 @@ Partial Public Class Form1
 
             ' The counter starts on the header row 23 and is raised before each write. Three board
             ' members therefore go to rows 24–26.
-            RowsToSkip = 23
-            strngLina = " "
-            teljari = " "
+            CurrentRow = 23
+            FirstCell = " "
+            LastCell = " "
             ' The loop stops at Rows.Count - 2, so the last grid row is never exported. With one
             ' row or none, the loop does not run.
             For i = 0 To GridHlutafelag.Rows.Count - 2
                 If HelperFunctions.CompareStrings(GridHlutafelag.Rows(i).Cells(1).Value.ToString, "Stjórn") = 0 Then
-                    RowsToSkip = RowsToSkip + 1
-                    ' strngLina stays " " until the first matching row. It then holds that row's A
+                    CurrentRow = CurrentRow + 1
+                    ' FirstCell stays " " until the first matching row. It then holds that row's A
                     ' cell and marks the top of the block to format below.
-                    If HelperFunctions.CompareStrings(strngLina, " ") = 0 Then strngLina = "A" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                    xlApp.Cells(RowsToSkip, 1) = GridHlutafelag.Rows(i).Cells(2).Value.ToString
-                    xlApp.Cells(RowsToSkip, 2) = GridHlutafelag.Rows(i).Cells(3).Value.ToString
+                    If HelperFunctions.CompareStrings(FirstCell, " ") = 0 Then FirstCell = "A" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                    xlApp.Cells(CurrentRow, 1) = GridHlutafelag.Rows(i).Cells(2).Value.ToString
+                    xlApp.Cells(CurrentRow, 2) = GridHlutafelag.Rows(i).Cells(3).Value.ToString
                     ' Only the board block adds cell 0 after " / ". The other sections join cells
                     ' 4–6 alone.
-                    xlApp.Cells(RowsToSkip, 3) = GridHlutafelag.Rows(i).Cells(4).Value.ToString & " " & _
+                    xlApp.Cells(CurrentRow, 3) = GridHlutafelag.Rows(i).Cells(4).Value.ToString & " " & _
                                         GridHlutafelag.Rows(i).Cells(5).Value.ToString & " " & GridHlutafelag.Rows(i).Cells(6).Value.ToString & " / " & _
                                         GridHlutafelag.Rows(i).Cells(0).Value.ToString
                 End If
             Next
             ' This is skipped when no row matched, so an empty section gets only its header. For
             ' example, three members give the range A24 to C26.
-            If HelperFunctions.CompareStrings(strngLina, " ") <> 0 Then
-                teljari = "C" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                xlRange = xlSheet.Range(strngLina, teljari)
+            If HelperFunctions.CompareStrings(FirstCell, " ") <> 0 Then
+                LastCell = "C" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                xlRange = xlSheet.Range(FirstCell, LastCell)
                 With xlRange
                     .Font.Bold = False
                     .Font.Name = "Arial"
@@ -277,15 +277,15 @@ Partial Public Class Form1
             End If
             'Nú er Framkvæmdastjórnin
             'hér er farið að bæta inn framkvæmdastjórum, prókúruhöfum og endurskoðendum
-            RowsToSkip = RowsToSkip + 2
+            CurrentRow = CurrentRow + 2
             ' Adding two leaves one blank row after the previous block. Three board members put
             ' this header on row 28, and none puts it on row 25.
-            strngLina = "A" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-            teljari = "C" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
+            FirstCell = "A" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+            LastCell = "C" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
 
-            xlApp.Cells(RowsToSkip, 2) = "Framkvæmdastjórn:"
+            xlApp.Cells(CurrentRow, 2) = "Framkvæmdastjórn:"
 
-            xlRange = xlSheet.Range(strngLina, teljari)
+            xlRange = xlSheet.Range(FirstCell, LastCell)
             With xlRange
                 .HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
                 .Merge()
@@ -302,22 +302,22 @@ Partial Public Class Form1
                 .Borders.LineStyle = 1
                 .Borders.Weight = 2
             End With
-            strngLina = " "
-            teljari = " "
+            FirstCell = " "
+            LastCell = " "
             For i = 0 To GridHlutafelag.Rows.Count - 2
                 If HelperFunctions.CompareStrings(GridHlutafelag.Rows(i).Cells(1).Value.ToString, "Framkvæmdastjórn") = 0 Then
-                    RowsToSkip = RowsToSkip + 1
-                    If HelperFunctions.CompareStrings(strngLina, " ") = 0 Then strngLina = "A" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                    xlApp.Cells(RowsToSkip, 1) = GridHlutafelag.Rows(i).Cells(2).Value.ToString
-                    xlApp.Cells(RowsToSkip, 2) = GridHlutafelag.Rows(i).Cells(3).Value.ToString
-                    xlApp.Cells(RowsToSkip, 3) = GridHlutafelag.Rows(i).Cells(4).Value.ToString & " " & _
+                    CurrentRow = CurrentRow + 1
+                    If HelperFunctions.CompareStrings(FirstCell, " ") = 0 Then FirstCell = "A" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                    xlApp.Cells(CurrentRow, 1) = GridHlutafelag.Rows(i).Cells(2).Value.ToString
+                    xlApp.Cells(CurrentRow, 2) = GridHlutafelag.Rows(i).Cells(3).Value.ToString
+                    xlApp.Cells(CurrentRow, 3) = GridHlutafelag.Rows(i).Cells(4).Value.ToString & " " & _
                                         GridHlutafelag.Rows(i).Cells(5).Value.ToString & " " & GridHlutafelag.Rows(i).Cells(6).Value.ToString
                 End If
             Next
 
-            If HelperFunctions.CompareStrings(strngLina, " ") <> 0 Then
-                teljari = "C" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                xlRange = xlSheet.Range(strngLina, teljari)
+            If HelperFunctions.CompareStrings(FirstCell, " ") <> 0 Then
+                LastCell = "C" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                xlRange = xlSheet.Range(FirstCell, LastCell)
                 With xlRange
                     .Font.Bold = False
                     .Font.Name = "Arial"
@@ -327,13 +327,13 @@ Partial Public Class Form1
                 End With
             End If
             'hér er farið að bæta inn prókúruhöfum
-            RowsToSkip = RowsToSkip + 2
-            strngLina = "A" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-            teljari = "C" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
+            CurrentRow = CurrentRow + 2
+            FirstCell = "A" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+            LastCell = "C" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
 
-            xlApp.Cells(RowsToSkip, 2) = "Prókúruhafi:"
+            xlApp.Cells(CurrentRow, 2) = "Prókúruhafi:"
 
-            xlRange = xlSheet.Range(strngLina, teljari)
+            xlRange = xlSheet.Range(FirstCell, LastCell)
             With xlRange
                 .Merge()
             End With
@@ -348,21 +348,21 @@ Partial Public Class Form1
                 .Borders.Weight = 2
             End With
             'Nú er prókúran
-            strngLina = " "
-            teljari = " "
+            FirstCell = " "
+            LastCell = " "
             For i = 0 To GridHlutafelag.Rows.Count - 2
                 If HelperFunctions.CompareStrings(GridHlutafelag.Rows(i).Cells(1).Value.ToString, "Prókúruhafi") = 0 Then
-                    RowsToSkip = RowsToSkip + 1
-                    If HelperFunctions.CompareStrings(strngLina, " ") = 0 Then strngLina = "A" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                    xlApp.Cells(RowsToSkip, 1) = GridHlutafelag.Rows(i).Cells(2).Value.ToString
-                    xlApp.Cells(RowsToSkip, 2) = GridHlutafelag.Rows(i).Cells(3).Value.ToString
-                    xlApp.Cells(RowsToSkip, 3) = GridHlutafelag.Rows(i).Cells(4).Value.ToString & " " & _
+                    CurrentRow = CurrentRow + 1
+                    If HelperFunctions.CompareStrings(FirstCell, " ") = 0 Then FirstCell = "A" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                    xlApp.Cells(CurrentRow, 1) = GridHlutafelag.Rows(i).Cells(2).Value.ToString
+                    xlApp.Cells(CurrentRow, 2) = GridHlutafelag.Rows(i).Cells(3).Value.ToString
+                    xlApp.Cells(CurrentRow, 3) = GridHlutafelag.Rows(i).Cells(4).Value.ToString & " " & _
                                         GridHlutafelag.Rows(i).Cells(5).Value.ToString & " " & GridHlutafelag.Rows(i).Cells(6).Value.ToString
                 End If
             Next
-            If HelperFunctions.CompareStrings(strngLina, " ") <> 0 Then
-                teljari = "C" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                xlRange = xlSheet.Range(strngLina, teljari)
+            If HelperFunctions.CompareStrings(FirstCell, " ") <> 0 Then
+                LastCell = "C" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                xlRange = xlSheet.Range(FirstCell, LastCell)
                 With xlRange
                     .Font.Bold = False
                     .Font.Name = "Arial"
@@ -373,13 +373,13 @@ Partial Public Class Form1
             End If
 
             'hér er farið að bæta inn endurskoðendum
-            RowsToSkip = RowsToSkip + 2
-            strngLina = "A" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-            teljari = "C" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
+            CurrentRow = CurrentRow + 2
+            FirstCell = "A" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+            LastCell = "C" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
 
-            xlApp.Cells(RowsToSkip, 2) = "Endurskoðandi:"
+            xlApp.Cells(CurrentRow, 2) = "Endurskoðandi:"
 
-            xlRange = xlSheet.Range(strngLina, teljari)
+            xlRange = xlSheet.Range(FirstCell, LastCell)
             With xlRange
                 .HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
                 .Merge()
@@ -396,21 +396,21 @@ Partial Public Class Form1
                 .Borders.Weight = 2
             End With
 
-            strngLina = " "
-            teljari = " "
+            FirstCell = " "
+            LastCell = " "
             For i = 0 To GridHlutafelag.Rows.Count - 2
                 If HelperFunctions.CompareStrings(GridHlutafelag.Rows(i).Cells(1).Value.ToString, "Endurskoðandi") = 0 Then
-                    RowsToSkip = RowsToSkip + 1
-                    If HelperFunctions.CompareStrings(strngLina, " ") = 0 Then strngLina = "A" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                    xlApp.Cells(RowsToSkip, 1) = GridHlutafelag.Rows(i).Cells(2).Value.ToString
-                    xlApp.Cells(RowsToSkip, 2) = GridHlutafelag.Rows(i).Cells(3).Value.ToString
-                    xlApp.Cells(RowsToSkip, 3) = GridHlutafelag.Rows(i).Cells(4).Value.ToString & " " & _
+                    CurrentRow = CurrentRow + 1
+                    If HelperFunctions.CompareStrings(FirstCell, " ") = 0 Then FirstCell = "A" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                    xlApp.Cells(CurrentRow, 1) = GridHlutafelag.Rows(i).Cells(2).Value.ToString
+                    xlApp.Cells(CurrentRow, 2) = GridHlutafelag.Rows(i).Cells(3).Value.ToString
+                    xlApp.Cells(CurrentRow, 3) = GridHlutafelag.Rows(i).Cells(4).Value.ToString & " " & _
                                         GridHlutafelag.Rows(i).Cells(5).Value.ToString & " " & GridHlutafelag.Rows(i).Cells(6).Value.ToString
                 End If
             Next
-            If HelperFunctions.CompareStrings(strngLina, " ") <> 0 Then
-                teljari = "C" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                xlRange = xlSheet.Range(strngLina, teljari)
+            If HelperFunctions.CompareStrings(FirstCell, " ") <> 0 Then
+                LastCell = "C" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                xlRange = xlSheet.Range(FirstCell, LastCell)
                 With xlRange
                     .Font.Bold = False
                     .Font.Name = "Arial"
@@ -518,38 +518,38 @@ Partial Public Class Form1
             End With
 
             'nú er lúppan
-            RowsToSkip = 11
-            strngLina = " "
-            teljari = " "
+            CurrentRow = 11
+            FirstCell = " "
+            LastCell = " "
             ' Every grid row except the last is written here, without the section filter the
             ' company view uses.
             For i = 0 To GridIStjornum.Rows.Count - 2
-                RowsToSkip = RowsToSkip + 1
+                CurrentRow = CurrentRow + 1
                 ' This runs once, on the first row written, so the block formatted below starts on
                 ' row 12.
-                If HelperFunctions.CompareStrings(strngLina, " ") = 0 Then strngLina = "A" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                xlApp.Cells(RowsToSkip, 1) = GridIStjornum.Rows(i).Cells(0).Value.ToString
-                xlApp.Cells(RowsToSkip, 2) = GridIStjornum.Rows(i).Cells(1).Value.ToString
+                If HelperFunctions.CompareStrings(FirstCell, " ") = 0 Then FirstCell = "A" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                xlApp.Cells(CurrentRow, 1) = GridIStjornum.Rows(i).Cells(0).Value.ToString
+                xlApp.Cells(CurrentRow, 2) = GridIStjornum.Rows(i).Cells(1).Value.ToString
                 ' When cell 2 is " ", the description is cell 3 alone. Otherwise it is cell 3, " -
                 ' " and cell 2.
                 If HelperFunctions.CompareStrings(GridIStjornum.Rows(i).Cells(2).Value.ToString, " ") = 0 Then
-                    xlApp.Cells(RowsToSkip, 3) = GridIStjornum.Rows(i).Cells(3).Value.ToString
+                    xlApp.Cells(CurrentRow, 3) = GridIStjornum.Rows(i).Cells(3).Value.ToString
                 Else
-                    xlApp.Cells(RowsToSkip, 3) = GridIStjornum.Rows(i).Cells(3).Value.ToString & " - " & GridIStjornum.Rows(i).Cells(2).Value.ToString
+                    xlApp.Cells(CurrentRow, 3) = GridIStjornum.Rows(i).Cells(3).Value.ToString & " - " & GridIStjornum.Rows(i).Cells(2).Value.ToString
                 End If
-                xlApp.Cells(RowsToSkip, 4) = GridIStjornum.Rows(i).Cells(4).Value.ToString & " " & GridIStjornum.Rows(i).Cells(5).Value.ToString & " / " & GridIStjornum.Rows(i).Cells(6).Value.ToString
-                xlApp.Cells(RowsToSkip, 5) = GridIStjornum.Rows(i).Cells(7).Value.ToString
+                xlApp.Cells(CurrentRow, 4) = GridIStjornum.Rows(i).Cells(4).Value.ToString & " " & GridIStjornum.Rows(i).Cells(5).Value.ToString & " / " & GridIStjornum.Rows(i).Cells(6).Value.ToString
+                xlApp.Cells(CurrentRow, 5) = GridIStjornum.Rows(i).Cells(7).Value.ToString
                 ' The date in column F is shown only when the flag in column E is not "N".
                 If HelperFunctions.CompareStrings(GridIStjornum.Rows(i).Cells(7).Value.ToString, "N") = 0 Then
-                    xlApp.Cells(RowsToSkip, 6) = " "
+                    xlApp.Cells(CurrentRow, 6) = " "
                 Else
-                    xlApp.Cells(RowsToSkip, 6) = GridIStjornum.Rows(i).Cells(8).Value.ToString
+                    xlApp.Cells(CurrentRow, 6) = GridIStjornum.Rows(i).Cells(8).Value.ToString
                 End If
             Next
-            ' With no rows, strngLina stays " " and rows from 12 down are left unformatted.
-            If HelperFunctions.CompareStrings(strngLina, " ") <> 0 Then
-                teljari = "F" & FixedDecimal.ConvertToString(RowsToSkip, 5, 0, False)
-                xlRange = xlSheet.Range(strngLina, teljari)
+            ' With no rows, FirstCell stays " " and rows from 12 down are left unformatted.
+            If HelperFunctions.CompareStrings(FirstCell, " ") <> 0 Then
+                LastCell = "F" & FixedDecimal.ConvertToString(CurrentRow, 5, 0, False)
+                xlRange = xlSheet.Range(FirstCell, LastCell)
                 With xlRange
                     .Font.Bold = False
                     .Font.Name = "Arial"

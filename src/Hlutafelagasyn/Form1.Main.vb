@@ -165,13 +165,13 @@ Partial Public Class Form1
         ''' LoadFromBuffer read from.
         ''' </summary>
         Public Function Dump() As String Implements ASNA.VisualRPG.Runtime.IDS2.Dump
-            Dim MyCharArray4(9) As Char
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Dagdmy, MyCharArray4, 0, 2)
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Strik1dmy, MyCharArray4, 2, 1)
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Mandmy, MyCharArray4, 3, 2)
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Strik2dmy, MyCharArray4, 5, 1)
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Ardmy, MyCharArray4, 6, 4)
-            Return New String(MyCharArray4)
+            Dim MyCharArray(9) As Char
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Dagdmy, MyCharArray, 0, 2)
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Strik1dmy, MyCharArray, 2, 1)
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Mandmy, MyCharArray, 3, 2)
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Strik2dmy, MyCharArray, 5, 1)
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Ardmy, MyCharArray, 6, 4)
+            Return New String(MyCharArray)
         End Function
 
         Public Overrides Function ToString() As String
@@ -179,37 +179,37 @@ Partial Public Class Form1
         End Function
 
         Public Function DumpToBuffer() As String Implements ASNA.VisualRPG.Runtime.IDS2.DumpToBuffer
-            Dim MyCharArray4(9) As Char
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Dagdmy, MyCharArray4, 0, 2)
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Strik1dmy, MyCharArray4, 2, 1)
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Mandmy, MyCharArray4, 3, 2)
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Strik2dmy, MyCharArray4, 5, 1)
-            ASNA.VisualRPG.Runtime.FixedString.GetChars(Ardmy, MyCharArray4, 6, 4)
-            Return New String(MyCharArray4)
+            Dim MyCharArray(9) As Char
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Dagdmy, MyCharArray, 0, 2)
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Strik1dmy, MyCharArray, 2, 1)
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Mandmy, MyCharArray, 3, 2)
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Strik2dmy, MyCharArray, 5, 1)
+            ASNA.VisualRPG.Runtime.FixedString.GetChars(Ardmy, MyCharArray, 6, 4)
+            Return New String(MyCharArray)
         End Function
 
         Public Sub Load(ByVal RecordStr As String) Implements ASNA.VisualRPG.Runtime.IDS2.Load
             ' Shorter input throws. Longer input is accepted, but only its first 10 characters are
             ' used and the rest is ignored.
             If RecordStr.Length < 10 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException
-            Dim MyCharArray5(9) As Char
-            RecordStr.CopyTo(0, MyCharArray5, 0, 10)
-            Dagdmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Dagdmy, MyCharArray5, 0, 2)
-            Strik1dmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Strik1dmy, MyCharArray5, 2, 1)
-            Mandmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Mandmy, MyCharArray5, 3, 2)
-            Strik2dmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Strik2dmy, MyCharArray5, 5, 1)
-            Ardmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Ardmy, MyCharArray5, 6, 4)
+            Dim MyCharArray(9) As Char
+            RecordStr.CopyTo(0, MyCharArray, 0, 10)
+            Dagdmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Dagdmy, MyCharArray, 0, 2)
+            Strik1dmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Strik1dmy, MyCharArray, 2, 1)
+            Mandmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Mandmy, MyCharArray, 3, 2)
+            Strik2dmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Strik2dmy, MyCharArray, 5, 1)
+            Ardmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Ardmy, MyCharArray, 6, 4)
         End Sub
 
         Public Sub LoadFromBuffer(ByVal RecordStr As String) Implements ASNA.VisualRPG.Runtime.IDS2.LoadFromBuffer
             If RecordStr.Length < 10 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException
-            Dim MyCharArray5(9) As Char
-            RecordStr.CopyTo(0, MyCharArray5, 0, 10)
-            Dagdmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Dagdmy, MyCharArray5, 0, 2)
-            Strik1dmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Strik1dmy, MyCharArray5, 2, 1)
-            Mandmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Mandmy, MyCharArray5, 3, 2)
-            Strik2dmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Strik2dmy, MyCharArray5, 5, 1)
-            Ardmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Ardmy, MyCharArray5, 6, 4)
+            Dim MyCharArray(9) As Char
+            RecordStr.CopyTo(0, MyCharArray, 0, 10)
+            Dagdmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Dagdmy, MyCharArray, 0, 2)
+            Strik1dmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Strik1dmy, MyCharArray, 2, 1)
+            Mandmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Mandmy, MyCharArray, 3, 2)
+            Strik2dmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Strik2dmy, MyCharArray, 5, 1)
+            Ardmy = ASNA.VisualRPG.Runtime.FixedString.SetChars(Ardmy, MyCharArray, 6, 4)
         End Sub
 
         Public Sub Clear() Implements ASNA.VisualRPG.Runtime.IDS2.Clear
